@@ -75,6 +75,9 @@ Public Class frmLinkView
         dgvLinks.Columns(1).Name = "Site Name"
         dgvLinks.Columns(2).Name = "Site URL"
         dgvLinks.Columns(3).Name = "Last Visit"
+        ' Last Visit holds dates, so its sorts go by date; they are shown as the database keeps them.
+        dgvLinks.Columns(3).CellTemplate.ValueType = GetType(Date)
+        dgvLinks.Columns(3).DefaultCellStyle.Format = "M-d-yyyy"
 
         ' Header clicks cannot sort, so the row order only changes through the sort buttons and
         ' the code below.
@@ -88,7 +91,7 @@ Public Class frmLinkView
     ''' reloading the grid.
     ''' </summary>
     Public Sub UpdateSiteData()
-        Dim newDate As Date = Date.Today.ToString("M-d-yyyy")
+        Dim newDate As Date = Date.Today
         Using conn = New SQLite.SQLiteConnection(String.Format("Data Source = '{0}';Version=3;", gv_dbName))
             Using cmd = New SQLite.SQLiteCommand("UPDATE LinkTable SET ytLastVisit = @ytLastVisit WHERE LID = @LID", conn)
                 conn.Open()
@@ -98,7 +101,7 @@ Public Class frmLinkView
                 cmd.Parameters.Add("@LID", DbType.Int32).Value = siteID
                 cmd.ExecuteNonQuery()
 
-                dgvLinks.Rows(selRow).Cells(3).Value = newDate.ToString("M-d-yyyy")
+                dgvLinks.Rows(selRow).Cells(3).Value = newDate
                 dgvLinks.Sort(dgvLinks.Columns(3), System.ComponentModel.ListSortDirection.Ascending)
 
                 ' selRow still holds the index from before the sort. Row 0 is selected again as it
@@ -168,7 +171,7 @@ Public Class frmLinkView
                         ' load.
                         Dim svisit As Date = CDate(rdr("ytLastVisit"))
                         Dim stype As String = rdr("ytSiteType").ToString
-                        dgvLinks.Rows.Add(lid, sname, surl, svisit.ToString("M-d-yyyy"))
+                        dgvLinks.Rows.Add(lid, sname, surl, svisit)
 
                         ' The WHERE clause gives every row the type gvSLT, so the label ends up
                         ' showing it. With no rows it keeps its design text.

@@ -1,0 +1,29 @@
+Namespace My.Resources
+
+    ''' <summary>
+    ''' The project's resources, from My Project/Resources.resx.
+    ''' </summary>
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()>
+    Friend Module Resources
+
+        Private resourceMan As Global.System.Resources.ResourceManager
+
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If resourceMan Is Nothing Then
+                    resourceMan = New Global.System.Resources.ResourceManager("BestLinks.Resources", GetType(Resources).Assembly)
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' The picture frmStart shows in its full layout.
+        ''' </summary>
+        Friend ReadOnly Property ytbt() As Global.System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("ytbt"), Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+    End Module
+End Namespace
