@@ -66,7 +66,7 @@ Partial Class frmLinkType
         Me.lbType.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lbType.Location = New System.Drawing.Point(20, 105)
         Me.lbType.Name = "lbType"
-        Me.lbType.Size = New System.Drawing.Size(250, 180)
+        Me.lbType.Size = New System.Drawing.Size(250, 150)
         Me.lbType.TabIndex = 2
         '
         'btnDelete
@@ -82,7 +82,7 @@ Partial Class frmLinkType
         'btnBack
         '
         Me.btnBack.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnBack.Location = New System.Drawing.Point(330, 250)
+        Me.btnBack.Location = New System.Drawing.Point(330, 220)
         Me.btnBack.Name = "btnBack"
         Me.btnBack.Size = New System.Drawing.Size(100, 35)
         Me.btnBack.TabIndex = 5
