@@ -69,7 +69,7 @@ Public Class frmADE
         End If
 
         ' A String that is Nothing compares equal to "" in VB, so this also stops a save when no
-        ' item was ever chosen, before strType.Trim() is reached.
+        ' item was ever chosen.
         If strType = "" Then
             gvalertType = "1"
             frmAlert.ShowDialog()
@@ -86,13 +86,13 @@ Public Class frmADE
             Exit Sub
         End If
 
-        Dim strValue As String = "(?:\\https://\\b||\\.exe\\b||\\.com\\b||\\.org\\b)"
+        Dim strValue As String = "(?:https://\b|\.exe\b|\.com\b|\.org\b)"
 
         Dim matches As MatchCollection
 
         matches = Regex.Matches(tbUrl.Text, strValue)
 
-        If matches.Count < 0 Then
+        If matches.Count < 1 Then
             gvalertType = "9"
             frmAlert.ShowDialog()
             tbUrl.Focus()
@@ -131,11 +131,12 @@ Public Class frmADE
                     ' The date is kept as text, month first with no leading zeros, so text order
                     ' is not date order.
                     cmd.Parameters.Add("@ytLastVisit", DbType.String).Value = dateToday.ToString("M-d-yyyy")
-                    cmd.Parameters.Add("@ytSiteType", DbType.String).Value = strType.Trim()
+                    cmd.Parameters.Add("@ytSiteType", DbType.String).Value = cbType.Text.Trim()
                     cmd.ExecuteNonQuery()
 
                 Catch ex As Exception
                     MsgBox("Insert Failed")
+                    Exit Sub
                 End Try
 
             End Using
@@ -207,13 +208,13 @@ Public Class frmADE
             Exit Sub
         End If
 
-        Dim strValue As String = "(?:\\https://\\b||\\.exe\\b||\\.com\\b||\\.org\\b)"
+        Dim strValue As String = "(?:https://\b|\.exe\b|\.com\b|\.org\b)"
 
         Dim matches As MatchCollection
 
         matches = Regex.Matches(tbUrl.Text, strValue)
 
-        If matches.Count < 0 Then
+        If matches.Count < 1 Then
             gvalertType = "9"
             frmAlert.ShowDialog()
             tbUrl.Focus()
@@ -247,7 +248,7 @@ Public Class frmADE
                 cmd.Parameters.Add("@ytChannelName", DbType.String).Value = tbSiteName.Text.Trim()
                 cmd.Parameters.Add("@ytLinkAddress", DbType.String).Value = tbUrl.Text.Trim()
                 cmd.Parameters.Add("@ytLastVisit", DbType.String).Value = dateToday.ToString("M-d-yyyy")
-                cmd.Parameters.Add("@ytSiteType", DbType.String).Value = strType.Trim()
+                cmd.Parameters.Add("@ytSiteType", DbType.String).Value = cbType.Text.Trim()
                 cmd.Parameters.Add("@LID", DbType.String).Value = gvID
                 cmd.ExecuteNonQuery()
 

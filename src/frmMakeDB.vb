@@ -33,6 +33,7 @@ Public Class frmMakeDB
             Try
                 conn = New SQLiteConnection(String.Format("Data Source = '{0}';Version=3;", gv_dbName))
                 conn.Open()
+                conn.Close()
             Catch ex As Exception
                 tbMessage.Text = "DB and Tables NOT Created"
             End Try
