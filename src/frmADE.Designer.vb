@@ -26,7 +26,7 @@ Partial Class frmADE
         Me.btnAdd = New System.Windows.Forms.Button()
         Me.btnCancel = New System.Windows.Forms.Button()
         Me.lblSiteName = New System.Windows.Forms.Label()
-        Me.blLinkAddress = New System.Windows.Forms.Label()
+        Me.lblLinkAddress = New System.Windows.Forms.Label()
         Me.tbSiteName = New System.Windows.Forms.TextBox()
         Me.tbUrl = New System.Windows.Forms.TextBox()
         Me.btnDelete = New System.Windows.Forms.Button()
@@ -67,16 +67,16 @@ Partial Class frmADE
         Me.lblSiteName.TabIndex = 3
         Me.lblSiteName.Text = "Site Name"
         '
-        'blLinkAddress
+        'lblLinkAddress
         '
-        Me.blLinkAddress.AutoSize = True
-        Me.blLinkAddress.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.blLinkAddress.ForeColor = System.Drawing.SystemColors.Desktop
-        Me.blLinkAddress.Location = New System.Drawing.Point(82, 129)
-        Me.blLinkAddress.Name = "blLinkAddress"
-        Me.blLinkAddress.Size = New System.Drawing.Size(53, 25)
-        Me.blLinkAddress.TabIndex = 4
-        Me.blLinkAddress.Text = "URL"
+        Me.lblLinkAddress.AutoSize = True
+        Me.lblLinkAddress.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblLinkAddress.ForeColor = System.Drawing.SystemColors.Desktop
+        Me.lblLinkAddress.Location = New System.Drawing.Point(82, 129)
+        Me.lblLinkAddress.Name = "lblLinkAddress"
+        Me.lblLinkAddress.Size = New System.Drawing.Size(53, 25)
+        Me.lblLinkAddress.TabIndex = 4
+        Me.lblLinkAddress.Text = "URL"
         '
         'tbSiteName
         '
@@ -166,7 +166,7 @@ Partial Class frmADE
         Me.Controls.Add(Me.btnDelete)
         Me.Controls.Add(Me.tbUrl)
         Me.Controls.Add(Me.tbSiteName)
-        Me.Controls.Add(Me.blLinkAddress)
+        Me.Controls.Add(Me.lblLinkAddress)
         Me.Controls.Add(Me.lblSiteName)
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.btnAdd)
@@ -185,7 +185,7 @@ Partial Class frmADE
     Friend WithEvents btnAdd As Button
     Friend WithEvents btnCancel As Button
     Friend WithEvents lblSiteName As Label
-    Friend WithEvents blLinkAddress As Label
+    Friend WithEvents lblLinkAddress As Label
     Friend WithEvents tbSiteName As TextBox
     Friend WithEvents tbUrl As TextBox
     Friend WithEvents btnDelete As Button

@@ -154,10 +154,10 @@ Public Class frmLinkView
 
     Private Sub ViewSearches()
 
-        Using dbncx = New SQLite.SQLiteConnection(String.Format("Data Source = '{0}';Version=3;", gv_dbName))
-            dbncx.Open()
+        Using conn = New SQLite.SQLiteConnection(String.Format("Data Source = '{0}';Version=3;", gv_dbName))
+            conn.Open()
             'define new instance of SQLite command tied to conn
-            Using cmd = New SQLite.SQLiteCommand("", dbncx)
+            Using cmd = New SQLite.SQLiteCommand("", conn)
                 ' The category is passed as a parameter and never joined into the SQL text.
                 cmd.CommandText = "SELECT * FROM LinkTable WHERE ytSiteType = @site"
                 cmd.Parameters.Add("@site", DbType.String).Value = gvSLT

@@ -9,8 +9,8 @@ Public Class frmMakeDB
     Public conn As SQLiteConnection
 
     Private Sub frmMakeDB_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim msgsTr As String = vbNewLine & "Click CREATE to make the Database" & vbNewLine & "and make the Database Tables"
-        tbMessage.Text = msgsTr
+        Dim msgStr As String = vbNewLine & "Click CREATE to make the Database" & vbNewLine & "and make the Database Tables"
+        tbMessage.Text = msgStr
         connStr = String.Format(connStr, gv_dbName)
     End Sub
 
