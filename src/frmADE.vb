@@ -272,9 +272,7 @@ Public Class frmADE
                 cmd.CommandText = "SELECT * FROM TypeTable"
                 Using reader As SQLiteDataReader = cmd.ExecuteReader()
                     Do While reader.Read()
-                        Dim tid_1 As Integer = CInt(reader("TID"))
-                        Dim str_1 = reader("tlType").ToString.Trim
-                        cbType.Items.Add(str_1)
+                        cbType.Items.Add(reader("tlType").ToString.Trim)
 
                     Loop
                 End Using

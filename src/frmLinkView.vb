@@ -106,7 +106,7 @@ Public Class frmLinkView
 
                 ' selRow still holds the index from before the sort. Row 0 is selected again as it
                 ' is; any other index moves one row down, so selRow 5 selects row 6.
-                Dim x As Integer = selRow
+                Dim x As Integer
                 If selRow = 0 Then
                     x = 0
                 Else
@@ -134,7 +134,7 @@ Public Class frmLinkView
             Else
                 If gvTxType = "View" Then
                     webPAGE = row.Cells(2).Value.ToString
-                    siteID = row.Cells(0).Value.ToString
+                    siteID = row.Cells(0).Value
                     ' The visit date is saved before the browser starts.
                     UpdateSiteData()
                     Process.Start("firefox.exe", webPAGE)

@@ -31,9 +31,6 @@ Public Class frmStart
     End Sub
 
     Private Sub FillComboBox()
-        Dim Tid As Integer
-        Dim tbName As String
-
         Using conn As New SQLiteConnection(String.Format("Data Source = '{0}';Version=3;", gv_dbName))
             conn.Open()
             Using myCmd As New SQLiteCommand("", conn)
@@ -42,9 +39,7 @@ Public Class frmStart
                 ' one list item, in reader order.
                 Using myDataReader As SQLiteDataReader = myCmd.ExecuteReader()
                     While myDataReader.Read()
-                        Tid = myDataReader("TID")
-                        tbName = myDataReader("tlType").ToString
-                        cbType.Items.Add(tbName)
+                        cbType.Items.Add(myDataReader("tlType").ToString)
                     End While
                 End Using
             End Using
