@@ -119,10 +119,10 @@ Public Class frmStart
     End Sub
     ''' <summary>
     ''' Escape reaches this handler from any focused control only because KeyPreview is True on the
-    ''' form; 27 is the Escape character code.
+    ''' form.
     ''' </summary>
     Public Sub frmStart_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
-        If Asc(e.KeyChar) = 27 Then Application.Exit()
+        If Asc(e.KeyChar) = Keys.Escape Then Application.Exit()
     End Sub
 
 End Class
